@@ -348,7 +348,7 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control4))
             ctrl.ID = "UpdatePanel2"
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "margin-top: 4px; height: 100%")
+            TryCast(CObj(ctrl), IAttributeAccessor)?.SetAttribute("style", "margin-top: 4px; height: 100%")
             Return ctrl
         End Function
 
