@@ -9,7 +9,7 @@ export MONO_IOMAP=all
 
 stop() {
     [ -f $state/nginx.pid ] && nginx -p $state -c "$top/run/nginx.conf" -s stop 2>/dev/null || true
-    for p in $state/*.pid; do [ -f "$p" ] && kill "$(cat "$p")" 2>/dev/null; rm -f "$p"; done
+    for p in $state/*.pid; do [ -f "$p" ] && { kill "$(cat "$p")" 2>/dev/null || true; }; rm -f "$p"; done
     return 0
 }
 
