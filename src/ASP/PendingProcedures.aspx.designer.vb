@@ -1016,7 +1016,7 @@ Namespace ASP
         Public Sub __DataBind__control72(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
-            target.SetDataBoundString(0, System.Convert.ToString(IIf(Me.Eval("PRC_PRIORITY") = "H", "<span id='lbCan' class='Legend LGShadow Priority' style='float: center; background-color: #D02118; color: rgb(252, 252, 252);' runat='server' visible='false' title='High Priority'><b>HP<b></span>", ""), CultureInfo.CurrentCulture))
+            target.SetDataBoundString(0, System.Convert.ToString(IIf(Me.Eval("PRC_PRIORITY").ToString() = "H", "<span id='lbCan' class='Legend LGShadow Priority' style='float: center; background-color: #D02118; color: rgb(252, 252, 252);' runat='server' visible='false' title='High Priority'><b>HP<b></span>", ""), CultureInfo.CurrentCulture))
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
