@@ -348,7 +348,7 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control4))
             ctrl.ID = "UpdatePanel2"
-            TryCast(CObj(ctrl), IAttributeAccessor)?.SetAttribute("style", "margin-top: 4px; height: 100%")
+            TryCast(CObj(ctrl), IAttributeAccessor)?.SetAttribute("style", "margin-top: 4px; height: 100%") ' through CObj: Mono aborts on a TryCast from UpdatePanel itself
             Return ctrl
         End Function
 
@@ -1060,8 +1060,8 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control12(ByVal __ctrl As DataControlFieldCollection)
-            Dim outletCodeField As BoundField = Me.__BuildControl__control13()
-            __ctrl.Add(outletCodeField)
+            Dim requestFromCodeField As BoundField = Me.__BuildControl__control13()
+            __ctrl.Add(requestFromCodeField)
             Dim priorityField As BoundField = Me.__BuildControl__control16()
             __ctrl.Add(priorityField)
             Dim emptyField As TemplateField = Me.__BuildControl__control19()
